@@ -356,8 +356,6 @@ Public Class frmMain
     End Sub
 
     Private Sub terminate()
-        Dim oForm As frmMain
-        oForm.Dispose()
         mExit = True
         Me.Close()
     End Sub
@@ -573,7 +571,7 @@ Public Class frmMain
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start("http://" + LinkLabel1.Text)
+        System.Diagnostics.Process.Start("xdg-open", "http://" + LinkLabel1.Text)
     End Sub
 
     'Show the options group for the holiday chosen in the combo box
