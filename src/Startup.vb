@@ -4,5 +4,7 @@ Module Startup
     <STAThread()> Sub Main()
         Dim oForm As New frmMain
         If Not oForm.IsDisposed Then Application.Run(oForm)
+        ' Mono leaves the tray icon out of the form's components: take it down while the display is there
+        oForm.icoSysTray.Dispose()
     End Sub
 End Module
