@@ -54,7 +54,7 @@ Namespace ActiveLock.NET
         End Function
 
         Private Function ReadDate(ByVal name As String, ByVal record As Boolean) As Date
-            Using oKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\" & RegistryPath & SoftwareName)
+            Using oKey As RegistryKey = TrialKey()
                 Dim value As Object = oKey.GetValue(name)
                 If value IsNot Nothing Then Return Date.Parse(CStr(value), CultureInfo.InvariantCulture)
             End Using
@@ -62,8 +62,12 @@ Namespace ActiveLock.NET
             Return Now
         End Function
 
+        Private Function TrialKey() As RegistryKey
+            Return Registry.CurrentUser.CreateSubKey("Software\" & RegistryPath & SoftwareName)
+        End Function
+
         Private Sub WriteDate(ByVal name As String, ByVal value As Date)
-            Using oKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\" & RegistryPath & SoftwareName)
+            Using oKey As RegistryKey = TrialKey()
                 oKey.SetValue(name, value.ToString("s", CultureInfo.InvariantCulture))
             End Using
         End Sub
