@@ -319,7 +319,7 @@ Public Class frmMain
         mnuHideShow.Text = "Hide Decorations"
         mnuLights.Text = "Hide Decorations"
         ' Creates a new thread
-        Dim myThread As New Thread(AddressOf SaveSettings)
+        Dim myThread As New Thread(Sub() Invoke(New MethodInvoker(AddressOf SaveSettings)))
         myThread.IsBackground = True
         myThread.Start()
         ' Saves the settings
@@ -503,6 +503,7 @@ Public Class frmMain
             'Temporary copy of image that is resized
             Dim bmpTemp As Bitmap = _
             CType(b.Clone, Bitmap)
+            b.Dispose()
             Dim nNewWidth, nNewHeight As Integer
             'Calculate new width and height
             nNewWidth = CType(Math.Round(nPercent * bmpTemp.Width), Integer)
@@ -526,6 +527,7 @@ Public Class frmMain
                     b.SetPixel(x, y, bmpTemp.GetPixel(CType(Math.Floor(x * fW), Integer), CType(Math.Floor(y * fH), Integer)))
                 Next
             Next
+            bmpTemp.Dispose()
         End If
         Return b
     End Function
@@ -550,7 +552,7 @@ Public Class frmMain
             mnuHideShow.Text = "Hide Decorations"
             mnuLights.Text = "Hide Decorations"
             ' Creates a new thread
-            Dim myThread As New Thread(AddressOf SaveSettings)
+            Dim myThread As New Thread(Sub() Invoke(New MethodInvoker(AddressOf SaveSettings)))
             myThread.IsBackground = True
             myThread.Start()
         Else

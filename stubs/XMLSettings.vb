@@ -6,8 +6,6 @@ Imports System.Xml
 Namespace XMLSettings
 
     Public Class Settings
-        ' the options window saves on two threads at once
-        Private Shared ReadOnly mLock As New Object
         Private ReadOnly mAppName As String
         Private ReadOnly mFileName As String
 
@@ -17,11 +15,9 @@ Namespace XMLSettings
         End Sub
 
         Public Function GetSettingInt(ByVal section As String, ByVal key As String, ByVal defaultValue As Integer) As Integer
-            SyncLock mLock
-                Dim oKey As XmlElement = FindKey(Load(), section, key, False)
-                If oKey Is Nothing Then Return defaultValue
-                Return CInt(oKey.GetAttribute("value"))
-            End SyncLock
+            Dim oKey As XmlElement = FindKey(Load(), section, key, False)
+            If oKey Is Nothing Then Return defaultValue
+            Return CInt(oKey.GetAttribute("value"))
         End Function
 
         Public Sub SaveSettingInt(ByVal section As String, ByVal key As String, ByVal value As Integer)
@@ -29,11 +25,9 @@ Namespace XMLSettings
         End Sub
 
         Public Sub SaveSettingStr(ByVal section As String, ByVal key As String, ByVal value As String)
-            SyncLock mLock
-                Dim oDoc As XmlDocument = Load()
-                FindKey(oDoc, section, key, True).SetAttribute("value", value)
-                oDoc.Save(mFileName)
-            End SyncLock
+            Dim oDoc As XmlDocument = Load()
+            FindKey(oDoc, section, key, True).SetAttribute("value", value)
+            oDoc.Save(mFileName)
         End Sub
 
         Private Function Load() As XmlDocument

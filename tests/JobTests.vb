@@ -151,6 +151,7 @@ Public Class JobTests
                 oForm.ComboBox2.SelectedIndex = 3
                 oForm.CheckBox2.Checked = False
                 oForm.btnApply.PerformClick()
+                Settle()
                 oForm.Dispose()
                 Dim oAgain As frmMain = Start()
                 Assert.Equal("Classic Style", oAgain.ComboBox1.Text)
