@@ -111,7 +111,7 @@ Public Class frmMain
         ' Resize the decorations based on the work area of the primary
         ' screen, so they don't get too large on a 1600x1200 screen.
         mRectWorkArea = System.Windows.Forms.Screen.GetWorkingArea(mRectWorkArea)
-        mNumLights = CType(CInt(((mRectWorkArea.Width - 10) / mSpacing)), Integer)
+        mNumLights = CInt((mRectWorkArea.Width - 10) / mSpacing)
         ReDim mDesktopDecorations(mNumLights)
         drawLights()
         mnuHideShow.Text = "Hide Decorations"
@@ -174,7 +174,7 @@ Public Class frmMain
         btnApply.Enabled = False
     End Sub
 
-    Private Sub Type()
+    Private Sub styleDisable()
         ComboBox1.Enabled = False
     End Sub
 
@@ -196,8 +196,6 @@ Public Class frmMain
         setOptionNames()
         Dim mItem As CheckBox
         For Each mItem In SelectedControlBox.Controls
-            mItem = mItem
-
             If mItem.Checked Then
                 'remove the space from the file name, because the file name must not have spaces
                 mLights(mTypesOfLights) = mItem.Text.Replace(" ", "") + xpclassic
@@ -218,7 +216,7 @@ Public Class frmMain
 
         If chkDualMonitors.Checked = False Then
             mSpacing = CInt(NumericUpDown1.Value)
-            mNumLights = CType(CInt(((mRectWorkArea.Width - 10) / mSpacing)), Integer)
+            mNumLights = CInt((mRectWorkArea.Width - 10) / mSpacing)
             ReDim mDesktopDecorations(mNumLights)
         End If
 
@@ -579,7 +577,7 @@ Public Class frmMain
     'Show the options group for the holiday chosen in the combo box
     Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
         hideOptions()
-        Type()
+        styleDisable()
         If ActiveLock1.RegisteredUser = False Then
             applyDisable()
         End If
