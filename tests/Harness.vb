@@ -116,7 +116,7 @@ Public Module Harness
     End Sub
 End Module
 
-' Job 2 reads the command line, so it runs in a process of its own: "mono DesktopDecorations.Tests.exe -min".
+' The start with -min reads the command line, so it runs in a process of its own: "mono DesktopDecorations.Tests.exe -min".
 Module MinimizedStart
     Sub Main()
         Dim oForm As frmMain = Start()

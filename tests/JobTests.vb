@@ -1,7 +1,7 @@
-' One test a job of ../shared/JOBS.md, each through frmMain as the program joins it.
+' One test for each thing the program does, each through frmMain as the program joins it.
 Public Class JobTests
 
-    <Fact> Sub Job01_StartShowsRegistrationThenTrialOptionsAndARowOfLights()
+    <Fact> Sub StartShowsRegistrationThenTrialOptionsAndARowOfLights()
         Run(Sub(oForm)
                 Assert.Equal({"Trial days used: 0 of 7"}, Said)
                 Assert.Equal("Christmas Lights", oForm.ComboBox3.Text)
@@ -20,7 +20,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job02_StartedWithMinHidesOnlyTheOptionsWindow()
+    <Fact> Sub StartedWithMinHidesOnlyTheOptionsWindow()
         Reset()
         Dim oCopies As List(Of Process) = StartCopies(1)
         Try
@@ -33,14 +33,14 @@ Public Class JobTests
         End Try
     End Sub
 
-    <Fact> Sub Job03_SecondCopyIsRefusedAndCloses()
+    <Fact> Sub SecondCopyIsRefusedAndCloses()
         Run(Sub(oForm)
                 Assert.Contains("Desktop Decorations is already running, double click the icon in the system tray to open it.", Said)
                 Assert.True(oForm.IsDisposed)
             End Sub, copies:=2)
     End Sub
 
-    <Fact> Sub Job05_ThemeShowsItsOptionsAndTheTrialAppliesTwo()
+    <Fact> Sub ThemeShowsItsOptionsAndTheTrialAppliesTwo()
         Run(Sub(oForm)
                 Dim groups = {oForm.Valentines, oForm.Easter, oForm.FourthofJuly, oForm.Thanksgiving, oForm.Christmas, oForm.Lights}
                 For i As Integer = 0 To 5
@@ -51,7 +51,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job06_ApplyRedrawsByStyleSizeAndSpacing()
+    <Fact> Sub ApplyRedrawsByStyleSizeAndSpacing()
         Run(Sub(oForm)
                 oForm.ComboBox1.SelectedIndex = 1
                 oForm.ComboBox2.SelectedIndex = 3
@@ -74,7 +74,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job07_TransparencyChangesEveryDecorationAndIsSaved()
+    <Fact> Sub TransparencyChangesEveryDecorationAndIsSaved()
         Run(Sub(oForm)
                 oForm.TrackBar1.Value = 10
                 Raise(oForm.TrackBar1, "OnScroll", EventArgs.Empty)
@@ -83,7 +83,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job08_HideAndShowDecorationsFromMenuAndTray()
+    <Fact> Sub HideAndShowDecorationsFromMenuAndTray()
         Run(Sub(oForm)
                 oForm.mnuHideShow.PerformClick()
                 Assert.Empty(Decorations())
@@ -94,7 +94,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job09_OptionsWindowHidesToTheTrayAndComesBack()
+    <Fact> Sub OptionsWindowHidesToTheTrayAndComesBack()
         Run(Sub(oForm)
                 oForm.Button1.PerformClick()
                 Assert.False(oForm.Visible)
@@ -109,7 +109,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job10_RegistrationRefusesEveryKey()
+    <Fact> Sub RegistrationRefusesEveryKey()
         Run(Sub(oForm)
                 Dim answers As New List(Of String)
                 OnRegister = Sub(oRegister)
@@ -126,14 +126,14 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job11_AboutShowsTitleAndVersion()
+    <Fact> Sub AboutShowsTitleAndVersion()
         Run(Sub(oForm)
                 oForm.mnuAbout.PerformClick()
                 Assert.Equal("Desktop Decorations Version " & GetType(frmMain).Assembly.GetName().Version.ToString(), Said.Last())
             End Sub)
     End Sub
 
-    <Fact> Sub Job12_ExitFromMenuOrTrayEndsTheProgram()
+    <Fact> Sub ExitFromMenuOrTrayEndsTheProgram()
         Run(Sub(oForm)
                 oForm.ComboBox2.SelectedIndex = 0
                 oForm.mnuExit.PerformClick()
@@ -145,7 +145,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job13_StyleAndSizeComeBackAtTheNextStart()
+    <Fact> Sub StyleAndSizeComeBackAtTheNextStart()
         Run(Sub(oForm)
                 oForm.ComboBox1.SelectedIndex = 1
                 oForm.ComboBox2.SelectedIndex = 3
@@ -161,7 +161,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact> Sub Job14_LinkOpensTheWebSiteInTheBrowser()
+    <Fact> Sub LinkOpensTheWebSiteInTheBrowser()
         Dim sFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "desktop-decorations-browser")).FullName
         Dim sOpened As String = Path.Combine(sFolder, "opened")
         File.Delete(sOpened)

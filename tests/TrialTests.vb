@@ -1,10 +1,10 @@
-' Job 4: the trial stays in force, counted in real days, and a clock set back ends it.
+' The trial stays in force, counted in real days, and a clock set back ends it.
 Public Class TrialTests
 
     <Theory>
     <InlineData(7, False)>
     <InlineData(8, True)>
-    Sub Job04_TrialEndsAfterSevenDays(ByVal daysUsed As Integer, ByVal ends As Boolean)
+    Sub TrialEndsAfterSevenDays(ByVal daysUsed As Integer, ByVal ends As Boolean)
         Reset()
         SetTrialDate("FirstRun", daysUsed)
         Run(Sub(oForm)
@@ -14,7 +14,7 @@ Public Class TrialTests
             End Sub, fresh:=False)
     End Sub
 
-    <Fact> Sub Job04_ClockSetBackEndsTheTrial()
+    <Fact> Sub ClockSetBackEndsTheTrial()
         Reset()
         SetTrialDate("LastRun", -1)
         Run(Sub(oForm)
